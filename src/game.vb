@@ -22,7 +22,7 @@ Public Class game
         mX = -20
         mY = -20
 
-        Dim bmp As Bitmap = New Bitmap(setting.selectedgame & "\img2.jpg")
+        Dim bmp As Bitmap = New Bitmap(IO.Path.Combine(setting.selectedgame, "img2.jpg"))
         picDown.Image = bmp
         picDown.Top = -1
         picDown.Left = -1
@@ -30,7 +30,7 @@ Public Class game
         picDown.Height = bmp.Height
 
 
-        bmp = New Bitmap(setting.selectedgame & "\img1.jpg")
+        bmp = New Bitmap(IO.Path.Combine(setting.selectedgame, "img1.jpg"))
         picUp.Image = bmp
         picUp.Top = -1
         picUp.Left = -1
@@ -40,7 +40,7 @@ Public Class game
         Ti = 0
 
         'txt파일 분리후 cbox에 삽입
-        Dim sr As New System.IO.StreamReader(setting.selectedgame & "\set.txt")
+        Dim sr As New System.IO.StreamReader(IO.Path.Combine(setting.selectedgame, "set.txt"))
         Dim txts As String
         Dim txt() As String
         Dim i As Integer
@@ -138,6 +138,23 @@ Public Class game
 
     End Sub
 
+
+    ' Each picture outlines every found spot, kept in cbFind as "x:top:width:height".
+    Private Sub picUp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        drawFind(e.Graphics)
+    End Sub
+
+    Private Sub picDown_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        drawFind(e.Graphics)
+    End Sub
+
+    Private Sub drawFind(ByVal g As Graphics)
+        For Each spot As String In cbFind.Items
+            Dim s() As String = Split(spot, ":")
+            rec = New Rectangle(CInt(s(0).Trim), CInt(s(1).Trim), CInt(s(2).Trim), CInt(s(3).Trim))
+            g.DrawRectangle(Pens.Red, rec)
+        Next
+    End Sub
 
     Private Sub err()
 

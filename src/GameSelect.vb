@@ -13,7 +13,7 @@ Public Class GameSelect
         ' The body runs before the check, so games needs at least one folder.
         Do
 
-            cbGameList.Items.Add(Split(setting.games(i).ToString, "\")(Split(setting.games(i).ToString, "\").Length - 1))
+            cbGameList.Items.Add(Split(setting.games(i).ToString, IO.Path.DirectorySeparatorChar)(Split(setting.games(i).ToString, IO.Path.DirectorySeparatorChar).Length - 1))
             i += 1
             If i = setting.games.Length Then
                 Exit Do
@@ -37,7 +37,7 @@ Public Class GameSelect
 
     Private Sub cbGameList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGameList.SelectedIndexChanged
         ' Each game folder needs img1.jpg; list indexes equal games indexes.
-        Dim img As New Bitmap(setting.games(cbGameList.SelectedIndex) & "\img1.jpg")
+        Dim img As New Bitmap(IO.Path.Combine(setting.games(cbGameList.SelectedIndex), "img1.jpg"))
         picGame.Image = img
         picGame.SizeMode = PictureBoxSizeMode.StretchImage
         lblGameName.Text = ": " & cbGameList.SelectedItem

@@ -1,10 +1,10 @@
 Module setting
-    Public gameroot As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase) & "\"
-    Public skins As String = gameroot & "skin\"
+    Public gameroot As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) & IO.Path.DirectorySeparatorChar
+    Public skins As String = gameroot & "skin" & IO.Path.DirectorySeparatorChar
     ''' <summary>
     ''' Read once, on first use; folders added later are not listed.
     ''' </summary>
-    Public games As String() = IO.Directory.GetDirectories(gameroot & "usergames\")
+    Public games As String() = IO.Directory.GetDirectories(gameroot & "usergames")
     Public selectedgame As String
 
     ''' <summary>

@@ -53,11 +53,11 @@ Public Class game
         cbSpot.Items.Clear()
         cbFind.Items.Clear()
         i = 0
-        ' The loop adds before testing, so at least index 1 is always read.
-        Do
+        ' The loop tests before adding, so a set.txt with no spots adds none.
+        Do While i < txt.Length - 2
             i += 1
             cbSpot.Items.Add(txt(i).Trim)
-        Loop Until i = txt.Length - 2
+        Loop
 
         ' 공백에 대한 보정
         If cbSpot.Items.Count < 1 Then

@@ -20,6 +20,15 @@ Public Class GameTests
                 Assert.Matches("^Time :[1-9]$", g.lbTime.Text)
                 g.Close()
             End Sub))
+        ' A set.txt with a head and no spots closes the game screen as it loads.
+        Dim setTxt As String = IO.Path.Combine(es.setting.games(0), "set.txt")
+        Dim kept As String = IO.File.ReadAllText(setTxt)
+        IO.File.WriteAllText(setTxt, "head;")
+        Try
+            Ui.Run(Sub() Ui.Play(Sub() Assert.Empty(Application.OpenForms.OfType(Of es.game)())))
+        Finally
+            IO.File.WriteAllText(setTxt, kept)
+        End Try
     End Sub
 
     <Fact>

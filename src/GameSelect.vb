@@ -38,6 +38,7 @@ Public Class GameSelect
     Private Sub cbGameList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGameList.SelectedIndexChanged
         ' Each game folder needs img1.jpg; list indexes equal games indexes.
         Dim img As New Bitmap(IO.Path.Combine(setting.games(cbGameList.SelectedIndex), "img1.jpg"))
+        If picGame.Image IsNot Nothing Then picGame.Image.Dispose()
         picGame.Image = img
         picGame.SizeMode = PictureBoxSizeMode.StretchImage
         lblGameName.Text = ": " & cbGameList.SelectedItem

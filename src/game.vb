@@ -23,6 +23,7 @@ Public Class game
         mY = -20
 
         Dim bmp As Bitmap = New Bitmap(IO.Path.Combine(setting.selectedgame, "img2.jpg"))
+        If picDown.Image IsNot Nothing Then picDown.Image.Dispose()
         picDown.Image = bmp
         picDown.Top = -1
         picDown.Left = -1
@@ -31,6 +32,7 @@ Public Class game
 
 
         bmp = New Bitmap(IO.Path.Combine(setting.selectedgame, "img1.jpg"))
+        If picUp.Image IsNot Nothing Then picUp.Image.Dispose()
         picUp.Image = bmp
         picUp.Top = -1
         picUp.Left = -1

@@ -7,7 +7,7 @@ Public Class Form1
 
         ' Clicks below y 240 on the title image close the program; any higher click opens game
         ' selection.
-        If e.Y > (240) Then
+        If e.Y > 240 Then
             Me.Close()
         Else
       

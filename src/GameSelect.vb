@@ -13,7 +13,7 @@ Public Class GameSelect
         ' The body runs before the check, so games needs at least one folder.
         Do
 
-            cbGameList.Items.Add(Split(setting.games(i).ToString, IO.Path.DirectorySeparatorChar)(Split(setting.games(i).ToString, IO.Path.DirectorySeparatorChar).Length - 1))
+            cbGameList.Items.Add(Split(setting.games(i), IO.Path.DirectorySeparatorChar)(Split(setting.games(i), IO.Path.DirectorySeparatorChar).Length - 1))
             i += 1
             If i = setting.games.Length Then
                 Exit Do
